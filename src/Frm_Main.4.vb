@@ -325,9 +325,7 @@ Partial Public Class Frm_Main
             ' Timer1_Tick compares this stored hour with the clock to detect the next hour.
             Settings2.Uur = DateAndTime.Now.Hour
 
-            If Settings2.Rec = True Then
-                lStart = DateAndTime.Now.Hour
-            End If
+            lStart = DateAndTime.Now.Hour
             '
             ' Haal Opname/Kwaliteit op uit Instellingen
             '
