@@ -15,6 +15,7 @@ Friend Class Frm_Licentie
 	Private Sub CmdClose_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdClose.Click
 		' This saves the last accepted code, not the text box contents.
 		My.Settings.LicentieCode = Licentie_Code
+		My.Settings.OmroepNaam = OmroepNaam
 		My.Settings.Save()
 		Me.DialogResult = System.Windows.Forms.DialogResult.Yes
 	End Sub
