@@ -110,7 +110,7 @@ Partial Public Class Frm_Main
             Dim CurrentVersion As String = My.Application.Info.Version.ToString
             Dim newestVersion As String = My.Application.Info.Version.ToString
             Dim DownloadUrl As String = String.Empty
-            Dim xmlUrl As String = "http://www.vendor.example/TelveNorVersion.txt"
+            Dim xmlUrl As String = My.Settings.UpdateUrl
             Dim request As HttpWebRequest = CType(WebRequest.Create(xmlUrl), HttpWebRequest)
             request.CachePolicy = New HttpRequestCachePolicy(HttpRequestCacheLevel.BypassCache)
             Dim doc As New XmlDocument
