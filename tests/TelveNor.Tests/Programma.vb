@@ -1,0 +1,146 @@
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Test helper: starts TelveNor as its Main does (My.Application.Run) on a window thread of its
+''' own, answers its message boxes, folder dialog and splash, and finds and clicks its controls.
+''' </summary>
+Friend NotInheritable Class Programma
+    Implements IDisposable
+
+    Public ReadOnly Meldingen As New Concurrent.ConcurrentQueue(Of String)
+    Public ReadOnly Antwoorden As New Concurrent.ConcurrentQueue(Of String)
+    Public MapKeuze As String
+    Public SplashGezien, Gestart, Klaar As Boolean
+    Public Hoofd As Frm_Main
+
+    ''' <summary>Default settings, a new empty recordings folder (set unless told not to); returns the folder.</summary>
+    Public Shared Function Schoon(Optional metMap As Boolean = True) As String
+        My.Settings.Reset()
+        My.Settings.Item("UpdateUrl") = "http://127.0.0.1:9/TelveNorVersion.txt"
+        Settings2.flgRecord = False
+        Settings2.Rec = False
+        Settings2.LogDir = String.Empty
+        Dim map As String = Path.Combine(Path.GetTempPath(), "telvenor-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(map)
+        If metMap Then My.Settings.LogDir = map
+        My.Settings.Save()
+        Return map
+    End Function
+
+    Public Sub New(Optional wacht As Boolean = True)
+        Dim draad As New Thread(AddressOf Draai) With {.IsBackground = True}
+        draad.SetApartmentState(ApartmentState.STA)
+        draad.Start()
+        If wacht Then WachtOp(Function() Gestart)
+    End Sub
+
+    Private Sub Draai()
+        Dim klok As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler klok.Tick, AddressOf Kijk
+        klok.Start()
+        Try
+            My.Application.Run(New String() {})
+        Finally
+            klok.Dispose()
+            Klaar = True
+        End Try
+    End Sub
+
+    Private Sub Kijk(sender As Object, e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            If TypeOf f Is Zalraren_Splash AndAlso f.Visible Then
+                SplashGezien = True
+                If Hoofd Is Nothing Then
+                    Hoofd = CType(f.Owner, Frm_Main)
+                    AddHandler Hoofd.Shown, Sub() Gestart = True
+                End If
+                f.DialogResult = DialogResult.OK
+            ElseIf f.GetType().Name = "MessageBoxForm" Then
+                Meldingen.Enqueue(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                Dim knop As String = Nothing
+                Antwoorden.TryDequeue(knop)
+                KlikKnop(f, knop)
+            ElseIf f.Text = "Browse For Folder" Then
+                If MapKeuze IsNot Nothing Then My.Forms.Frm_Main.FolderBrowserDialog1.SelectedPath = MapKeuze
+                KlikKnop(f, If(MapKeuze Is Nothing, "Cancel", "OK"))
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Clicks the button with this text on a form, or its first button.</summary>
+    Public Shared Sub KlikKnop(f As Control, tekst As String)
+        Dim knoppen = Alle(f).OfType(Of Button)()
+        knoppen.First(Function(b) tekst Is Nothing OrElse b.Text.Replace("&", "") = tekst).PerformClick()
+    End Sub
+
+    Public Shared Function Alle(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(k) {k}.Concat(Alle(k)))
+    End Function
+
+    ''' <summary>The control (or File-menu entry) of a ribbon item, by its Name or Text.</summary>
+    Public Function Vind(naam As String) As Object
+        Return Ui(Function()
+                      Dim c As Object = Alle(Hoofd).FirstOrDefault(Function(k) k.Name = naam OrElse k.Text = naam)
+                      If c Is Nothing Then c = Alle(Hoofd).OfType(Of ToolStrip)().SelectMany(Function(s) MenuItems(s.Items)).FirstOrDefault(Function(m) m.Name = naam)
+                      Return c
+                  End Function)
+    End Function
+
+    Private Shared Function MenuItems(items As ToolStripItemCollection) As IEnumerable(Of ToolStripItem)
+        Return items.Cast(Of ToolStripItem)().SelectMany(Function(i) {i}.Concat(If(TypeOf i Is ToolStripDropDownItem, MenuItems(CType(i, ToolStripDropDownItem).DropDownItems), {})))
+    End Function
+
+    ''' <summary>Clicks a ribbon item (button, toggle or File-menu entry) without waiting for what it opens.</summary>
+    Public Sub Klik(naam As String)
+        Dim c As Object = Vind(naam)
+        Assert.NotNull(c)
+        Hoofd.BeginInvoke(Sub() c.PerformClick())
+    End Sub
+
+    Public Function Ui(Of T)(f As Func(Of T)) As T
+        Return CType(Hoofd.Invoke(f), T)
+    End Function
+
+    Public Sub Ui(a As Action)
+        Hoofd.Invoke(a)
+    End Sub
+
+    Public Shared Sub WachtOp(voorwaarde As Func(Of Boolean), Optional seconden As Integer = 20)
+        Dim klok = Diagnostics.Stopwatch.StartNew()
+        While Not voorwaarde()
+            If klok.Elapsed.TotalSeconds > seconden Then Throw New TimeoutException()
+            Thread.Sleep(50)
+        End While
+    End Sub
+
+    ''' <summary>The next message box text, waiting for it.</summary>
+    Public Function Melding() As String
+        Dim tekst As String = Nothing
+        WachtOp(Function() Meldingen.TryDequeue(tekst))
+        Return tekst
+    End Function
+
+    ''' <summary>An open dialog of this type, waiting for it.</summary>
+    Public Function Dialoog(Of T As Form)() As T
+        Dim f As T = Nothing
+        WachtOp(Function()
+                    f = Ui(Function() Application.OpenForms.OfType(Of T)().FirstOrDefault())
+                    Return f IsNot Nothing
+                End Function)
+        Return f
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Not Klaar AndAlso Hoofd IsNot Nothing Then
+            Ui(Sub()
+                   Hoofd.AudioSoundRecorder1.Stop()
+                   Settings2.flgRecord = False
+                   Hoofd.Timer1.Enabled = False
+                   Hoofd.Close()
+               End Sub)
+        End If
+        WachtOp(Function() Klaar)
+    End Sub
+End Class
