@@ -29,10 +29,55 @@ Friend NotInheritable Class Programma
         Return map
     End Function
 
-    Public Sub New(Optional wacht As Boolean = True)
-        Dim draad As New Thread(AddressOf Draai) With {.IsBackground = True}
+    ''' <summary>Plans these hours on every day of the week (all others off) and saves.</summary>
+    Public Shared Sub Plan(ParamArray uren() As Integer)
+        For Each dag In {"Zondag", "Maandag", "Dinsdag", "Woensdag", "Donderdag", "Vrijdag", "Zaterdag"}
+            Dim lijst As New Specialized.StringCollection
+            lijst.AddRange(Enumerable.Range(0, 24).Select(Function(uur) If(uren.Contains(uur), "1", "0")).ToArray())
+            My.Settings.Item(dag) = lijst
+        Next
+        My.Settings.Save()
+    End Sub
+
+    ''' <summary>LogDir\yyyy-MM-dd_HH.mp3 of this hour in a folder.</summary>
+    Public Shared Function UurBestand(map As String) As String
+        Return Path.Combine(map, Now.ToString("yyyy-MM-dd_HH") & ".mp3")
+    End Function
+
+    ''' <summary>Bitrate (kbit/s) and sample rate of an MPEG-1 layer III file's first frame, after its ID3v2 tag.</summary>
+    Public Shared Function Mp3Kop(bestand As String) As Tuple(Of Integer, Integer)
+        Dim b As Byte() = File.ReadAllBytes(bestand)
+        Dim i As Integer = If(b(0) = &H49 AndAlso b(1) = &H44 AndAlso b(2) = &H33, 10 + (b(6) << 21 Or b(7) << 14 Or b(8) << 7 Or b(9)), 0)
+        Assert.True(b(i) = &HFF AndAlso (b(i + 1) And &HFE) = &HFA, "no MPEG-1 layer III frame")
+        Return Tuple.Create({0, 32, 40, 48, 56, 64, 80, 96, 112, 128, 160, 192, 224, 256, 320}(b(i + 2) >> 4), {44100, 48000, 32000}((b(i + 2) >> 2) And 3))
+    End Function
+
+    Public Function Tekst(naam As String) As String
+        Return Ui(Function() CStr(Vind(naam).Text))
+    End Function
+
+    ''' <summary>The colour of the record light.</summary>
+    Public Function Licht() As Color
+        Return Ui(Function() CType(Hoofd.PB_RecLight.Image, Bitmap).GetPixel(0, 0))
+    End Function
+
+    ' One window thread for every run: Application.Exit ends the message loop of the first one.
+    Private Shared ReadOnly Rij As New Concurrent.BlockingCollection(Of Programma)
+    Private Shared ReadOnly Venster As Thread = StartVenster()
+
+    Private Shared Function StartVenster() As Thread
+        Dim draad As New Thread(Sub()
+                                    For Each p As Programma In Rij.GetConsumingEnumerable()
+                                        p.Draai()
+                                    Next
+                                End Sub) With {.IsBackground = True}
         draad.SetApartmentState(ApartmentState.STA)
         draad.Start()
+        Return draad
+    End Function
+
+    Public Sub New(Optional wacht As Boolean = True)
+        Rij.Add(Me)
         If wacht Then WachtOp(Function() Gestart)
     End Sub
 
@@ -41,7 +86,7 @@ Friend NotInheritable Class Programma
         AddHandler klok.Tick, AddressOf Kijk
         klok.Start()
         Try
-            My.Application.Run(New String() {})
+            Call New My.MyApplication().Run(New String() {})
         Finally
             klok.Dispose()
             Klaar = True
@@ -135,6 +180,7 @@ Friend NotInheritable Class Programma
     Public Sub Dispose() Implements IDisposable.Dispose
         If Not Klaar AndAlso Hoofd IsNot Nothing Then
             Ui(Sub()
+                   Hoofd.Nfi.Visible = False
                    Hoofd.AudioSoundRecorder1.Stop()
                    Settings2.flgRecord = False
                    Hoofd.Timer1.Enabled = False
