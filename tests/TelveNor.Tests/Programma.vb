@@ -18,7 +18,6 @@ Friend NotInheritable Class Programma
     ''' <summary>Default settings, a new empty recordings folder (set unless told not to); returns the folder.</summary>
     Public Shared Function Schoon(Optional metMap As Boolean = True) As String
         My.Settings.Reset()
-        My.Settings.Item("UpdateUrl") = "http://127.0.0.1:9/TelveNorVersion.txt"
         Settings2.flgRecord = False
         Settings2.Rec = False
         Settings2.LogDir = String.Empty
@@ -50,6 +49,17 @@ Friend NotInheritable Class Programma
         Dim i As Integer = If(b(0) = &H49 AndAlso b(1) = &H44 AndAlso b(2) = &H33, 10 + (b(6) << 21 Or b(7) << 14 Or b(8) << 7 Or b(9)), 0)
         Assert.True(b(i) = &HFF AndAlso (b(i + 1) And &HFE) = &HFA, "no MPEG-1 layer III frame")
         Return Tuple.Create({0, 32, 40, 48, 56, 64, 80, 96, 112, 128, 160, 192, 224, 256, 320}(b(i + 2) >> 4), {44100, 48000, 32000}((b(i + 2) >> 2) And 3))
+    End Function
+
+    ''' <summary>Starts recording this hour with the Record button.</summary>
+    Public Sub NeemOp()
+        Klik("cmdRecord")
+        WachtOp(Function() Settings2.flgRecord)
+    End Sub
+
+    ''' <summary>A control of an open dialog, by name.</summary>
+    Public Function Deel(Of T As Control)(dialoog As Form, naam As String) As T
+        Return Ui(Function() CType(Alle(dialoog).First(Function(c) c.Name = naam), T))
     End Function
 
     Public Function Tekst(naam As String) As String
