@@ -189,6 +189,15 @@ Friend NotInheritable Class Programma
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If Not Klaar AndAlso Hoofd IsNot Nothing Then
+            ' A dialog that a failed test left open is closed first.
+            WachtOp(Function() Ui(Function()
+                                      Dim open = Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot Hoofd AndAlso f.Modal AndAlso f.Visible).ToArray()
+                                      For Each f In open
+                                          f.DialogResult = DialogResult.Cancel
+                                          f.Close()
+                                      Next
+                                      Return open.Length = 0
+                                  End Function))
             Ui(Sub()
                    Hoofd.Nfi.Visible = False
                    Hoofd.AudioSoundRecorder1.Stop()
