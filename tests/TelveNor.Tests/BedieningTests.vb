@@ -1,6 +1,36 @@
 Public Class BedieningTests
 
     <Fact>
+    Public Sub J3_LicentieInvoerenAccepteertCodeEnBewaartOmroep()
+        Programma.Schoon()
+        Using p As New Programma()
+            Dim code As String = My.Settings.LicentieCode
+            p.Klik("RibbonButtonLicentie2")
+            Dim lic As Frm_Licentie = p.Dialoog(Of Frm_Licentie)()
+            p.Ui(Sub()
+                     lic.Cmd_Edit.PerformClick()
+                     lic.Txt_Licentie.Text = "geen geldige code"
+                     lic.Cmd_SerieUpdate.PerformClick()
+                 End Sub)
+            p.Melding()
+            Assert.Equal("U heeft een verkeerd Licentie nummer ingetoetst", p.Melding())
+            Assert.Equal(code, ALgemeen.Licentie_Code)
+            Dim nieuw As String = ALgemeen.Encryption()
+            p.Ui(Sub()
+                     lic.Txt_Licentie.Text = nieuw
+                     lic.Txt_omroep.Text = "Radio Test"
+                     lic.Cmd_SerieUpdate.PerformClick()
+                 End Sub)
+            Assert.Equal(CheckState.Checked, p.Ui(Function() lic.Chk_evaluatie.CheckState))
+            Assert.Equal(Today.ToShortDateString(), p.Ui(Function() lic.Txt_Datum.Text))
+            p.Ui(Sub() lic.CmdClose.PerformClick())
+        End Using
+        My.Settings.Reload()
+        Assert.Equal("Radio Test", My.Settings.OmroepNaam)
+        Assert.Equal(ALgemeen.Licentie_Code, My.Settings.LicentieCode)
+    End Sub
+
+    <Fact>
     Public Sub J7_PlanningAllesOkBewaartNietsAnnulerenNiet()
         Programma.Schoon()
         Using p As New Programma()
@@ -20,9 +50,72 @@ Public Class BedieningTests
     End Sub
 
     <Fact>
+    Public Sub J12_ApparaatKeuzeVolumeEnMute()
+        Programma.Schoon()
+        Using p As New Programma()
+            p.Melding()
+            p.Ui(Sub() CType(p.Vind("CB_InpDevice"), ComboBox).SelectedIndex = 1)
+            Assert.Equal(1, My.Settings.InputDevice)
+            p.Ui(Sub() CType(p.Vind("trackBarRenderMasterVolume"), TrackBar).Value = 30)
+            Assert.Equal("Huidig Volume: 30", p.Tekst("labelCurrLevelRender"))
+            p.Klik("TB_OutputMute")
+            Programma.WachtOp(Function() p.Ui(Function()
+                                                   Dim stil As Boolean
+                                                   p.Hoofd.AudioSoundRecorder1.CoreAudioDevices.MuteGet(AudioSoundRecorder.enumCoreAudioDataFlows.eRender, 0, stil)
+                                                   Return stil
+                                               End Function))
+            p.Klik("RButton_ControlPanelInput")
+            Assert.Contains(",,1", p.Melding())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J16_ErrorLogZonderFoutenGeeftMelding()
+        Programma.Schoon()
+        Dim log As String = Path.Combine(My.Application.Info.DirectoryPath, "TelveNor.log")
+        Using p As New Programma()
+            p.Melding()
+            File.Delete(log)
+            p.Klik("RibbonButtonErrorLog")
+            Assert.Equal("Er zijn nog geen errors opgeslagen.", p.Melding())
+            Frm_Main.logger.Error("J16 test fout")
+            Assert.Contains("ERROR J16 test fout", File.ReadAllText(log))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub J17_HistoryStaatNaastProgramma()
         ' Debian's Mono does not hand documents on to xdg-open, so History only is checked to ship where the button opens it.
         Assert.Contains("Version " & My.Application.Info.Version.ToString, File.ReadAllText(Path.Combine(My.Application.Info.DirectoryPath, "History.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub J18_WebsiteGeeftAdresDoor()
+        ' Mono first looks for a web address as a program on PATH: a stand-in there records what it is handed.
+        Programma.Schoon()
+        Dim pad As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+        Dim standIn As String = pad & "/http://www.vendor.example/index.php/zalraren-light"
+        Directory.CreateDirectory(Path.GetDirectoryName(standIn))
+        File.WriteAllText(standIn, "#!/bin/sh" & vbLf & "echo ""$0"" > """ & pad & "/geopend""" & vbLf)
+        Diagnostics.Process.Start("chmod", "+x """ & standIn & """").WaitForExit()
+        Environment.SetEnvironmentVariable("PATH", pad & ":" & Environment.GetEnvironmentVariable("PATH"))
+        Using p As New Programma()
+            p.Klik("RibbonButtonwebsite")
+            Programma.WachtOp(Function() File.Exists(pad & "/geopend"))
+        End Using
+        Assert.EndsWith("http://www.vendor.example/index.php/zalraren-light", File.ReadAllText(pad & "/geopend").Trim())
+    End Sub
+
+    <Fact>
+    Public Sub J19_AboutToontVersie()
+        Programma.Schoon()
+        Using p As New Programma()
+            p.Klik("RibbonButtonAbout")
+            Dim over As AboutBox2 = p.Dialoog(Of AboutBox2)()
+            Programma.WachtOp(Function() p.Ui(Function() over.LabelVersion.Text) = "Version " & My.Application.Info.Version.ToString)
+            Assert.Equal("About ZalraRen Light", p.Ui(Function() over.Text))
+            p.Ui(Sub() over.Close())
+        End Using
     End Sub
 
 End Class

@@ -14,6 +14,8 @@ Friend NotInheritable Class Programma
     Public MapKeuze As String
     Public SplashGezien, Gestart, Klaar As Boolean
     Public Hoofd As Frm_Main
+    ' Every dialog met: Mono keeps Modal set until its ShowDialog has returned.
+    Private ReadOnly Dialogen As New List(Of Form)
 
     ''' <summary>Default settings, a new empty recordings folder (set unless told not to); returns the folder.</summary>
     Public Shared Function Schoon(Optional metMap As Boolean = True) As String
@@ -105,6 +107,7 @@ Friend NotInheritable Class Programma
 
     Private Sub Kijk(sender As Object, e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            If f.Modal AndAlso Not Dialogen.Contains(f) Then Dialogen.Add(f)
             If TypeOf f Is Zalraren_Splash AndAlso f.Visible Then
                 SplashGezien = True
                 If Hoofd Is Nothing Then
@@ -184,28 +187,33 @@ Friend NotInheritable Class Programma
                     f = Ui(Function() Application.OpenForms.OfType(Of T)().FirstOrDefault())
                     Return f IsNot Nothing
                 End Function)
+        Ui(Sub() Dialogen.Add(f))
         Return f
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If Not Klaar AndAlso Hoofd IsNot Nothing Then
-            ' A dialog that a failed test left open is closed first.
-            WachtOp(Function() Ui(Function()
-                                      Dim open = Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot Hoofd AndAlso f.Modal AndAlso f.Visible).ToArray()
-                                      For Each f In open
-                                          f.DialogResult = DialogResult.Cancel
-                                          f.Close()
-                                      Next
-                                      Return open.Length = 0
-                                  End Function))
-            Ui(Sub()
-                   Hoofd.Nfi.Visible = False
-                   Hoofd.AudioSoundRecorder1.Stop()
-                   Settings2.flgRecord = False
-                   Hoofd.Timer1.Enabled = False
-                   Hoofd.Close()
-               End Sub)
-        End If
+        If Not Klaar AndAlso Hoofd IsNot Nothing Then WachtOp(Function() Ui(AddressOf Sluit))
         WachtOp(Function() Klaar)
     End Sub
+
+    ''' <summary>Closes the main window once no dialog's loop runs: Mono would lose the program's end inside one.
+    ''' A dialog that a failed test left open is closed first.</summary>
+    Private Function Sluit() As Boolean
+        Dim open = Dialogen.Where(Function(f) f.Modal AndAlso Not f.IsDisposed).ToArray()
+        For Each f In open.Where(Function(d) d.Visible AndAlso d.DialogResult = DialogResult.None)
+            f.DialogResult = DialogResult.Cancel
+            f.Close()
+        Next
+        If open.Length > 0 Then
+            ' A dialog's loop looks at its form only after a window message, and a call from here is none.
+            Hoofd.Invalidate()
+            Return False
+        End If
+        Hoofd.Nfi.Visible = False
+        Hoofd.AudioSoundRecorder1.Stop()
+        Settings2.flgRecord = False
+        Hoofd.Timer1.Enabled = False
+        Hoofd.Close()
+        Return True
+    End Function
 End Class
