@@ -70,6 +70,52 @@ Public Class BedieningTests
     End Sub
 
     <Fact>
+    Public Sub J15_UpdateControleLeestVersieBestand()
+        ' The stand-in version file is served on a free port of 127.0.0.1. Mono reads application settings from the
+        ' entry program's config, which a test domain has not, so UpdateUrl is given each time the settings load.
+        Dim versie As String = File.ReadAllText(Path.Combine(My.Application.Info.DirectoryPath, "..", "..", "..", "..", "..", "stubs", "update", "TelveNorVersion.txt"))
+        Dim vrij As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        vrij.Start()
+        Dim adres As String = "http://127.0.0.1:" & CType(vrij.LocalEndpoint, Net.IPEndPoint).Port & "/"
+        vrij.Stop()
+        Dim server As New Net.HttpListener
+        server.Prefixes.Add(adres)
+        server.Start()
+        Dim bediening As New Thread(Sub()
+                                         Try
+                                             While True
+                                                 Dim vraag = server.GetContext()
+                                                 Dim inhoud As Byte() = Text.Encoding.UTF8.GetBytes(versie)
+                                                 vraag.Response.OutputStream.Write(inhoud, 0, inhoud.Length)
+                                                 vraag.Response.Close()
+                                             End While
+                                         Catch ex As Exception
+                                         End Try
+                                     End Sub) With {.IsBackground = True}
+        bediening.Start()
+        Dim geladen As Configuration.SettingsLoadedEventHandler = Sub() My.Settings.Item("UpdateUrl") = adres & "TelveNorVersion.txt"
+        AddHandler My.Settings.SettingsLoaded, geladen
+        Try
+            Programma.Schoon()
+            Using p As New Programma()
+                p.Melding()
+                Assert.True(p.Ui(Function() CType(p.Vind("RibbonLabelVersion"), Control).Visible))
+                p.Klik("RibbonButtonUpdate")
+                Assert.Equal("U heeft de nieuwste versie", p.Melding())
+                versie = versie.Replace("<version>1.0.0.0</version>", "<version>9.0.0.0</version>")
+                p.Antwoorden.Enqueue("No")
+                p.Klik("RibbonButtonUpdate2")
+                Assert.Equal("Nieuwe Versie downloaden vanaf Internet?", p.Melding())
+                Programma.WachtOp(Function() p.Ui(Function() CType(p.Vind("RibbonLabelNewVersion"), Control).Visible))
+            End Using
+        Finally
+            RemoveHandler My.Settings.SettingsLoaded, geladen
+            My.Settings.Reload()
+            server.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub J16_ErrorLogZonderFoutenGeeftMelding()
         Programma.Schoon()
         Dim log As String = Path.Combine(My.Application.Info.DirectoryPath, "TelveNor.log")
