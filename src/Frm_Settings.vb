@@ -20,10 +20,10 @@ Public Class Frm_Settings
             For Rij = 1 To 23
                 ControlMaken = New Label
                 With DirectCast(ControlMaken, Label)
-                    .Size = New System.Drawing.Size(21, 13)
-                    ' The columns are 24 px apart, so hour 5 has its label at x = 205 and its
-                    ' boxes at x = 206.
-                    .Location = New System.Drawing.Point(85 + 24 * Rij, 11)
+                    .Size = New System.Drawing.Size(21, lbl_Uur0.Height)
+                    ' The columns are 24 px apart from the designer's hour-0 column, so hour 5 has
+                    ' its boxes 120 px right of chk_Ma0 and its label 1 px left of them.
+                    .Location = New System.Drawing.Point(chk_Ma0.Left - 1 + 24 * Rij, lbl_Uur0.Top)
 
                     ' Hour labels are never looked up by name. Only the CheckBox names below have
                     ' to stay unique.
@@ -56,8 +56,8 @@ Public Class Frm_Settings
                             Case 6
                                 .Name = "chk_Zo" & Rij
                         End Select
-                        ' Row y is 27 + 24 * Kol, so Sunday (Kol 6) lands at y = 171.
-                        .Location = New System.Drawing.Point(86 + 24 * Rij, 27 + (24 * Kol))
+                        ' Each row takes its y from the hour-0 box of the same day.
+                        .Location = New System.Drawing.Point(chk_Ma0.Left + 24 * Rij, Me.Controls(.Name.Substring(0, 6) & "0").Top)
                     End With
                     Me.Controls.Add(NPlankje)
                 Next

@@ -36,6 +36,7 @@ Public Class BedieningTests
         Using p As New Programma()
             p.Klik("RB_Planning")
             Dim planning As Frm_Settings = p.Dialoog(Of Frm_Settings)()
+            Assert.False(p.Ui(Function() p.Deel(Of CheckBox)(planning, "chk_Zo1").Bounds.IntersectsWith(planning.chk_Zo0.Bounds)))
             p.Ui(Sub() planning.but_CheckAll.PerformClick())
             p.Ui(Sub() planning.cmdOK.PerformClick())
             Assert.All({My.Settings.Zondag, My.Settings.Woensdag, My.Settings.Zaterdag}, Sub(dag) Assert.Equal(Enumerable.Repeat("1", 24), dag.Cast(Of String)()))
