@@ -469,6 +469,8 @@ Partial Public Class Frm_Main
                         txt_uur.Text = String.Empty
                         lbl_Duration.Text = "00:00:00"
                     End If
+                Else
+                    Exit Sub
                 End If
             End If
 

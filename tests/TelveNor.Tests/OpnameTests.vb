@@ -42,20 +42,27 @@ Public Class OpnameTests
     End Sub
 
     <Fact>
-    Public Sub J5_StopSluitBestandNaBevestiging()
+    Public Sub J5_StopSluitBestandNaBevestigingEnNeeNeemtVerderOp()
         Dim map As String = Programma.Schoon()
         Programma.Plan(Now.Hour)
         Using p As New Programma()
             p.NeemOp()
             Thread.Sleep(1000)
             p.Melding()
+            p.Antwoorden.Enqueue("No")
+            p.Klik("cmdStop")
+            Assert.Equal("Werkelijk stoppen met opnemen?", p.Melding())
+            Dim lengte As Long = New FileInfo(Programma.UurBestand(map)).Length
+            Thread.Sleep(500)
+            Assert.True(Settings2.flgRecord)
+            Assert.True(New FileInfo(Programma.UurBestand(map)).Length > lengte)
             p.Antwoorden.Enqueue("Yes")
             p.Klik("cmdStop")
             Assert.Equal("Werkelijk stoppen met opnemen?", p.Melding())
             Programma.WachtOp(Function() Not Settings2.flgRecord)
             Assert.Equal(Color.FromArgb(0, 255, 0), p.Licht())
             Assert.Equal("", p.Tekst("txt_naam"))
-            Dim lengte As Long = New FileInfo(Programma.UurBestand(map)).Length
+            lengte = New FileInfo(Programma.UurBestand(map)).Length
             Thread.Sleep(500)
             Assert.Equal(lengte, New FileInfo(Programma.UurBestand(map)).Length)
         End Using
