@@ -612,6 +612,8 @@ Partial Public Class Frm_Main
                         fRecordType = "ABR " & CStr(Settings2.Mp3AbrBitrate / 1000) & " Kb/s, "
                         logger.Debug("Frm_Main StartRecord AudioSoundRecorder MP3 ABR " & fRecordType)
                     Case 3
+                        AudioSoundRecorder1.EncodeFormats.MP3.EncodeMode = AudioSoundRecorder.enumMp3EncodeModes.MP3ENC_MODE_CUSTOM
+                        AudioSoundRecorder1.EncodeFormats.MP3.CustomString = Settings2.MP3Command
                         fRecordType = "Custom Lame Command, "
                         logger.Debug("Frm_Main StartRecord AudioSoundRecorder MP3 " & fRecordType)
                 End Select

@@ -394,6 +394,8 @@ Partial Public Class Frm_Main
                         fRecordType = "ABR " & Settings2.Mp3AbrBitrate / 1000 & " Kb/s, "
                         logger.Debug("Frm_Main LoadMp3Format AudioSoundRecorder MP3 ABR " & fRecordType)
                     Case 3
+                        .EncodeFormats.MP3.EncodeMode = enumMp3EncodeModes.eCustom
+                        .EncodeFormats.MP3.CustomString = Settings2.MP3Command
                         fRecordType = "Custom Lame Command, "
                         logger.Debug("Frm_Main LoadMp3Format AudioSoundRecorder MP3 " & fRecordType)
                 End Select

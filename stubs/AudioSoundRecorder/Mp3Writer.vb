@@ -40,6 +40,9 @@ Friend Class Mp3Writer
     <DllImport(Lame)> Private Shared Sub id3tag_set_year(g As IntPtr, s As Byte())
     End Sub
 
+    ' LAME's preset ids for Medium, Standard, Extreme, Insane, and their names in a LAME command.
+    Private Shared ReadOnly s_presetIds() As Integer = {1006, 1001, 1002, 1003}
+    Private Shared ReadOnly s_presetNames() As String = {"medium", "standard", "extreme", "insane"}
     Private ReadOnly m_lame As IntPtr
     Private ReadOnly m_file As FileStream
 
@@ -57,8 +60,23 @@ Friend Class Mp3Writer
             Case enumMp3EncodeModes.eABR
                 lame_set_VBR(m_lame, 3)
                 lame_set_VBR_mean_bitrate_kbps(m_lame, mp3.ABR \ 1000)
-            Case Else ' LAME's preset ids for Medium, Standard, Extreme, Insane
-                If mp3.Preset < enumMp3EncodePresets.None Then lame_set_preset(m_lame, {1006, 1001, 1002, 1003}(mp3.Preset))
+            Case enumMp3EncodeModes.eCustom ' -b <kbps>, --abr <kbps> and --preset <name>; other words are passed over
+                Dim words = If(mp3.CustomString, "").Split({" "c}, StringSplitOptions.RemoveEmptyEntries)
+                For i = 0 To words.Length - 2
+                    Select Case words(i)
+                        Case "-b"
+                            lame_set_VBR(m_lame, 0)
+                            lame_set_brate(m_lame, CInt(Val(words(i + 1))))
+                        Case "--abr"
+                            lame_set_VBR(m_lame, 3)
+                            lame_set_VBR_mean_bitrate_kbps(m_lame, CInt(Val(words(i + 1))))
+                        Case "--preset"
+                            Dim p = Array.IndexOf(s_presetNames, words(i + 1))
+                            If p >= 0 Then lame_set_preset(m_lame, s_presetIds(p))
+                    End Select
+                Next
+            Case Else
+                If mp3.Preset < enumMp3EncodePresets.None Then lame_set_preset(m_lame, s_presetIds(mp3.Preset))
         End Select
         id3tag_init(m_lame)
         id3tag_add_v2(m_lame)

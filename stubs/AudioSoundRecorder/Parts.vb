@@ -16,6 +16,7 @@ Public Class Mp3Options
     Public Property Preset As enumMp3EncodePresets
     Public Property CBR As Integer = 128000 ' bit/s
     Public Property ABR As Integer = 128000 ' bit/s
+    Public Property CustomString As String ' LAME command line options
 
     Private Shared ReadOnly s_modes() As String = {"Preset", "CBR (constant bitrate)", "ABR (average bitrate)", "Custom LAME command"}
 

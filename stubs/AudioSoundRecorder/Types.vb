@@ -6,7 +6,7 @@ Public Enum enumEncodingFormats
     eEncodingFormatMP3 = MP3
 End Enum
 
-' Values are the indexes of GetEncodeModeDesc (3 = custom command has no name in src/).
+' Values are the indexes of GetEncodeModeDesc.
 Public Enum enumMp3EncodeModes
     presetQuality
     MP3ENC_MODE_PRESET = presetQuality
@@ -15,6 +15,8 @@ Public Enum enumMp3EncodeModes
     eCBR = MP3ENC_MODE_CBR
     MP3ENC_MODE_ABR = 2
     eABR = MP3ENC_MODE_ABR
+    MP3ENC_MODE_CUSTOM = 3
+    eCustom = MP3ENC_MODE_CUSTOM
 End Enum
 
 ' Values are list positions (Settings2.MP3Preset); None leaves LAME's defaults.

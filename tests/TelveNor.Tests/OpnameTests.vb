@@ -145,6 +145,23 @@ Public Class OpnameTests
     End Sub
 
     <Fact>
+    Public Sub J8_EigenLameCommandoGebruiktBijVolgendeOpname()
+        Dim map As String = Programma.Schoon()
+        Programma.Plan(Now.Hour)
+        Using p As New Programma()
+            p.Klik("RibbonButtonSetMp3")
+            Dim mp3 As frm_MP3 = p.Dialoog(Of frm_MP3)()
+            p.Ui(Sub() p.Deel(Of ComboBox)(mp3, "comboBoxEncodeModes").SelectedIndex = 3)
+            p.Ui(Sub() p.Deel(Of TextBox)(mp3, "txt_CustomLame").Text = "-b 64")
+            p.Ui(Sub() p.Deel(Of Button)(mp3, "cmdOK").PerformClick())
+            p.NeemOp()
+            Thread.Sleep(1000)
+            p.Ui(Sub() p.Hoofd.AudioSoundRecorder1.Stop())
+        End Using
+        Assert.Equal(Tuple.Create(64, 44100), Programma.Mp3Kop(Programma.UurBestand(map)))
+    End Sub
+
+    <Fact>
     Public Sub J13_AutomatischeVersterkingBewaardEnVerhoogtNiveau()
         Programma.Schoon()
         Programma.Plan(Now.Hour)
