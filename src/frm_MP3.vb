@@ -129,9 +129,9 @@ Public Class frm_MP3
                     Dim checkInt As String
                     cur_format = audioSoundRecorder1.GetSupportedRecordFormatDesc(nCurrInputDevice, count)
                     'ONLY ADD FORMATS <= 48000 SINCE ALL OTHER FORMATS WILL CRASH ON MOST COMPUTERS!
-                    checkInt = cur_format.Substring(0, 6) 'trim off the trailing "Hz" & whatever else!
-                    ' A description shorter than six characters, or one not starting with a
-                    ' number, throws. That ends the loop and skips restoring the saved selection.
+                    checkInt = cur_format.Split(" "c)(0) 'trim off the trailing "Hz" & whatever else!
+                    ' A description not starting with a number throws. That ends the loop and
+                    ' skips restoring the saved selection.
                     If CInt(checkInt) <= 48000 Then
                         comboInputFormats.Items.Add(cur_format)
                     End If
@@ -178,7 +178,7 @@ Public Class frm_MP3
             Else
                 Settings2.Mp3AbrBitrate = 0 'cancel any previously selected ABR setting
                 ' An empty or non-numeric bitrate text throws here. Nothing below is then saved or
-                ' persisted.
+                ' persisted, and the Catch keeps the dialog open.
                 Settings2.Mp3CBRBitrate = CInt(comboOutputCBR.Text)
             End If
 
@@ -207,6 +207,8 @@ Public Class frm_MP3
             My.Settings.Save()
         Catch ex As Exception
             logger.Error("frm_MP3-UpdateSettings() " + ex.Message)
+            Me.DialogResult = DialogResult.None
+            MessageBox.Show("Instellingen niet opgeslagen: " + ex.Message, "Zalraren Light", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -217,7 +219,8 @@ Public Class frm_MP3
     End Sub
 
     ''' <summary>
-    ''' cmdOK has DialogResult.OK, so the form closes after saving. Apply saves and keeps it open.
+    ''' cmdOK has DialogResult.OK, so the form closes after a successful save. Apply saves and
+    ''' keeps it open.
     ''' </summary>
     Private Sub CmdOK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdOK.Click
 

@@ -134,6 +134,12 @@ Public Class OpnameTests
             Dim mp3 As frm_MP3 = p.Dialoog(Of frm_MP3)()
             Assert.Equal(4, p.Deel(Of ComboBox)(mp3, "comboInputFormats").Items.Count)
             Assert.Equal(4, p.Deel(Of ComboBox)(mp3, "comboBoxEncodeModes").Items.Count)
+            ' ABR without a saved ABR bitrate has no bitrate to save, and says so.
+            p.Ui(Sub() p.Deel(Of ComboBox)(mp3, "comboBoxEncodeModes").SelectedIndex = 2)
+            p.Melding()
+            p.Ui(Sub() p.Deel(Of Button)(mp3, "cmdApply").PerformClick())
+            Assert.StartsWith("Instellingen niet opgeslagen", p.Melding())
+            p.Ui(Sub() p.Deel(Of ComboBox)(mp3, "comboBoxEncodeModes").SelectedIndex = 1)
             p.Ui(Sub() p.Deel(Of ComboBox)(mp3, "comboOutputCBR").SelectedItem = "192000")
             p.Ui(Sub() p.Deel(Of Button)(mp3, "cmdOK").PerformClick())
             Assert.Equal(192000, My.Settings.Mp3CBRBitrate)
