@@ -116,7 +116,9 @@ Partial Public Class Frm_Main
             Dim doc As New XmlDocument
             Dim nodes As XmlNodeList
 
-            doc.Load(request.GetResponse.GetResponseStream)
+            Using response As WebResponse = request.GetResponse
+                doc.Load(response.GetResponseStream)
+            End Using
             Dim i As Integer
             nodes = doc.GetElementsByTagName("version")
             For i = 0 To nodes.Count - 1
@@ -136,7 +138,7 @@ Partial Public Class Frm_Main
             Else
                 If Handmatig Then
                     If MessageBox.Show("Nieuwe Versie downloaden vanaf Internet?", "Zalraren Light", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
-                        My.Computer.Network.DownloadFile(DownloadUrl, My.Computer.FileSystem.SpecialDirectories.Temp.ToString + "\TelveNor.zip")
+                        My.Computer.Network.DownloadFile(DownloadUrl, My.Computer.FileSystem.SpecialDirectories.Temp.ToString + "\TelveNor.zip", "", "", False, 100000, True)
                         System.Diagnostics.Process.Start(My.Computer.FileSystem.SpecialDirectories.Temp.ToString + "\TelveNor.zip")
                         Application.Exit()
                     End If
@@ -144,6 +146,7 @@ Partial Public Class Frm_Main
             End If
         Catch ex As Exception
             logger.Error("frm_Main-ControleerUpdate() " & ex.Message)
+            If Handmatig Then MessageBox.Show("Update mislukt: " & ex.Message, "Zalraren Light", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     Private Sub TB_OutputMute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TB_OutputMute.Click
@@ -183,7 +186,7 @@ Partial Public Class Frm_Main
         Select Case iWantedOutputDevice
             Case -1
                 AudioSoundRecorder1.CoreAudioDevices.DefaultGet(enumCoreAudioDataFlows.eRender, enumCoreAudioRoles.eMultimedia, iCurrentOutputDevice)
-            Case Is > nCount
+            Case Is >= nCount
                 AudioSoundRecorder1.CoreAudioDevices.DefaultGet(enumCoreAudioDataFlows.eRender, enumCoreAudioRoles.eMultimedia, iCurrentOutputDevice)
             Case Is >= 0
                 iCurrentOutputDevice = iWantedOutputDevice
@@ -209,7 +212,7 @@ Partial Public Class Frm_Main
         Select Case iWantedInputDevice
             Case -1
                 AudioSoundRecorder1.CoreAudioDevices.DefaultGet(enumCoreAudioDataFlows.eCapture, enumCoreAudioRoles.eMultimedia, iCurrentOutputDevice)
-            Case Is > nCount
+            Case Is >= nCount
                 AudioSoundRecorder1.CoreAudioDevices.DefaultGet(enumCoreAudioDataFlows.eCapture, enumCoreAudioRoles.eMultimedia, iCurrentOutputDevice)
             Case Is >= 0
                 iCurrentOutputDevice = iWantedInputDevice
@@ -292,13 +295,13 @@ Partial Public Class Frm_Main
                 Me.labelCurrLevelCapture.Text = "Huidig Volume: " & flt_Volume.ToString
             End If
         Catch ex As Exception
-
+            logger.Error("frm_Main-UpdateDevice() " & ex.Message)
             Return
 
         End Try
     End Sub
 
-    Private Sub CB_OutDevice_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CB_InpDevice.SelectedIndexChanged
+    Private Sub CB_OutDevice_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CB_OutDevice.SelectedIndexChanged
         UpdateDevice(enumCoreAudioDataFlows.eRender)
         If Not My.Settings.OutputDevice.Equals(CB_OutDevice.SelectedIndex) Then
             My.Settings.OutputDevice = CB_OutDevice.SelectedIndex

@@ -53,8 +53,14 @@ Public Class BedieningTests
     <Fact>
     Public Sub J12_ApparaatKeuzeVolumeEnMute()
         Programma.Schoon()
+        ' Saved devices that are no longer there (index = count) fall back to the default device.
+        My.Settings.OutputDevice = 1
+        My.Settings.InputDevice = 2
+        My.Settings.Save()
         Using p As New Programma()
             p.Melding()
+            Assert.Equal(0, p.Ui(Function() CType(p.Vind("CB_OutDevice"), ComboBox).SelectedIndex))
+            Assert.Equal(0, p.Ui(Function() CType(p.Vind("CB_InpDevice"), ComboBox).SelectedIndex))
             p.Ui(Sub() CType(p.Vind("CB_InpDevice"), ComboBox).SelectedIndex = 1)
             Assert.Equal(1, My.Settings.InputDevice)
             p.Ui(Sub() CType(p.Vind("trackBarRenderMasterVolume"), TrackBar).Value = 30)
@@ -108,6 +114,15 @@ Public Class BedieningTests
                 p.Klik("RibbonButtonUpdate2")
                 Assert.Equal("Nieuwe Versie downloaden vanaf Internet?", p.Melding())
                 Programma.WachtOp(Function() p.Ui(Function() CType(p.Vind("RibbonLabelNewVersion"), Control).Visible))
+                ' Yes downloads the zip into the temp folder, over an earlier download. Mono can't open it.
+                Dim zip As String = Path.Combine(Path.GetTempPath(), "TelveNor.zip")
+                File.WriteAllText(zip, "oud")
+                versie = versie.Replace("http://127.0.0.1:8000/", adres)
+                p.Antwoorden.Enqueue("Yes")
+                p.Klik("RibbonButtonUpdate2")
+                Assert.Equal("Nieuwe Versie downloaden vanaf Internet?", p.Melding())
+                Assert.StartsWith("Update mislukt", p.Melding())
+                Assert.Equal(versie, File.ReadAllText(zip))
             End Using
         Finally
             RemoveHandler My.Settings.SettingsLoaded, geladen
