@@ -37,7 +37,7 @@ Public Class AudioSoundRecorder
     Public ReadOnly Property GraphicBarsManager As New GraphicBars
     Public ReadOnly Property DisplayVUMeter As New VUMeterDisplay
 
-    ' Every capture device offers these formats (rate in the first six characters).
+    ' Every capture device offers these formats (rate before the first space).
     Private Shared ReadOnly s_formats() As String = {"8000 Hz, 16 bit, mono", "22050 Hz, 16 bit, stereo", "44100 Hz, 16 bit, stereo", "48000 Hz, 16 bit, stereo", "96000 Hz, 16 bit, stereo"}
 
     Private WithEvents m_timer As New Timer With {.Interval = 50}
