@@ -131,15 +131,14 @@ Partial Public Class Frm_Main
             Me.RibbonLabelVersion.Visible = CurrentVersion.Equals(newestVersion)
             Me.RibbonLabelNewVersion.Visible = Not CurrentVersion.Equals(newestVersion)
             If CurrentVersion.Equals(newestVersion) Then
-                Dim regel As String = String.Format("Version {0}", My.Application.Info.Version.ToString)
                 If Handmatig Then
                     MessageBox.Show("U heeft de nieuwste versie", "Zalraren Light", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
             Else
                 If Handmatig Then
                     If MessageBox.Show("Nieuwe Versie downloaden vanaf Internet?", "Zalraren Light", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
-                        My.Computer.Network.DownloadFile(DownloadUrl, My.Computer.FileSystem.SpecialDirectories.Temp.ToString + "\TelveNor.zip", "", "", False, 100000, True)
-                        System.Diagnostics.Process.Start(My.Computer.FileSystem.SpecialDirectories.Temp.ToString + "\TelveNor.zip")
+                        My.Computer.Network.DownloadFile(DownloadUrl, My.Computer.FileSystem.SpecialDirectories.Temp + "\TelveNor.zip", "", "", False, 100000, True)
+                        System.Diagnostics.Process.Start(My.Computer.FileSystem.SpecialDirectories.Temp + "\TelveNor.zip")
                         Application.Exit()
                     End If
                 End If
@@ -179,7 +178,7 @@ Partial Public Class Frm_Main
             Dim strDeviceDesc As String = AudioSoundRecorder1.CoreAudioDevices.DescGet(enumCoreAudioDataFlows.eRender, i, enumCoreAudioDeviceNames.eLong)
 
             CB_OutDevice.Items.Add(strDeviceDesc)
-            System.Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+            i += 1
         End While
         Dim iCurrentOutputDevice As Integer = 0
         Dim iWantedOutputDevice As Integer = My.Settings.OutputDevice
@@ -204,20 +203,20 @@ Partial Public Class Frm_Main
         While i < nCount
             Dim strDeviceDesc As String = AudioSoundRecorder1.CoreAudioDevices.DescGet(enumCoreAudioDataFlows.eCapture, i, enumCoreAudioDeviceNames.eLong)
             CB_InpDevice.Items.Add(strDeviceDesc)
-            System.Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+            i += 1
         End While
 
         Dim iCurrentInputDevice As Integer = 0
         Dim iWantedInputDevice As Integer = My.Settings.InputDevice
         Select Case iWantedInputDevice
             Case -1
-                AudioSoundRecorder1.CoreAudioDevices.DefaultGet(enumCoreAudioDataFlows.eCapture, enumCoreAudioRoles.eMultimedia, iCurrentOutputDevice)
+                AudioSoundRecorder1.CoreAudioDevices.DefaultGet(enumCoreAudioDataFlows.eCapture, enumCoreAudioRoles.eMultimedia, iCurrentInputDevice)
             Case Is >= nCount
-                AudioSoundRecorder1.CoreAudioDevices.DefaultGet(enumCoreAudioDataFlows.eCapture, enumCoreAudioRoles.eMultimedia, iCurrentOutputDevice)
+                AudioSoundRecorder1.CoreAudioDevices.DefaultGet(enumCoreAudioDataFlows.eCapture, enumCoreAudioRoles.eMultimedia, iCurrentInputDevice)
             Case Is >= 0
-                iCurrentOutputDevice = iWantedInputDevice
+                iCurrentInputDevice = iWantedInputDevice
         End Select
-        CB_InpDevice.SelectedIndex = iCurrentOutputDevice
+        CB_InpDevice.SelectedIndex = iCurrentInputDevice
         Return True
     End Function
 
@@ -232,7 +231,6 @@ Partial Public Class Frm_Main
             End If
 
             Dim eError As enumErrorCodes = enumErrorCodes.OK
-            Dim fVolumeScalar As Single = 0.00
             Dim flt_Volume As Single = 0.00
             Dim fVolumeMin As Single = 0.00
             Dim fVolumeMax As Single = 0.00
@@ -334,12 +332,12 @@ Partial Public Class Frm_Main
         Dim nSelected As Int32
         If e.nDataFlow = enumCoreAudioDataFlows.eRender Then
             nSelected = Me.CB_OutDevice.SelectedIndex
-            If nSelected <> Fix(e.nDeviceIndex) Then
+            If nSelected <> e.nDeviceIndex Then
                 Exit Sub
             End If
         Else
             nSelected = Me.CB_InpDevice.SelectedIndex
-            If nSelected <> Fix(e.nDeviceIndex) Then
+            If nSelected <> e.nDeviceIndex Then
                 Exit Sub
             End If
         End If
@@ -349,7 +347,7 @@ Partial Public Class Frm_Main
     End Sub
 
 
-    Private Sub RibbonButtonSetHoogQ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RibbonButtonSetMp3.Click
+    Private Sub RibbonButtonSetMp3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RibbonButtonSetMp3.Click
         logger.Debug("Frm_Main RibbonButtonSetMp3.Click")
         Using objfrm_MP3 As New frm_MP3 With {
                 .audioSoundRecorder1 = AudioSoundRecorder1,
