@@ -46,15 +46,14 @@ Public Class frm_MP3
 
     Private Sub GetPresets()
         Try
-            Dim ijk As String() = [Enum].GetNames(GetType(AudioSoundRecorder.enumMp3EncodePresets))
-            Dim kji As Array = [Enum].GetValues(GetType(AudioSoundRecorder.enumMp3EncodePresets))
+            Dim presetNames As String() = [Enum].GetNames(GetType(AudioSoundRecorder.enumMp3EncodePresets))
             Dim i As Integer = 0
 
             cmb_Presets.Items.Clear()
-            For i = 0 To ijk.Length - 1
+            For i = 0 To presetNames.Length - 1
                 ' GetNames orders names by enum value, so MP3Preset stores a list position, not
                 ' the enum value.
-                cmb_Presets.Items.Add(ijk(i).ToString)
+                cmb_Presets.Items.Add(presetNames(i))
             Next
 
             cmb_Presets.SelectedIndex = Settings2.MP3Preset
