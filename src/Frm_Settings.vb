@@ -11,57 +11,56 @@ Public Class Frm_Settings
             ' The logger is assigned only here, so every method that logs relies on Load having
             ' run first.
             logger = LogManager.GetLogger("TelveNor")
-            Dim Rij As Integer = 0
-            Dim Kol As Integer = 0
-            Dim ControlMaken As Control
-            Dim NPlankje As Control
+            Dim Uur As Integer = 0
+            Dim Dag As Integer = 0
+            Dim lblUur As Label
+            Dim chkUur As CheckBox
             ' Hour 0 comes from the designer (chk_Ma0 to chk_Zo0 and lbl_Uur0), so only hours 1 to
             ' 23 are built here.
-            For Rij = 1 To 23
-                ControlMaken = New Label
-                With DirectCast(ControlMaken, Label)
+            For Uur = 1 To 23
+                lblUur = New Label
+                With lblUur
                     .Size = New System.Drawing.Size(21, lbl_Uur0.Height)
                     ' The columns are 24 px apart from the designer's hour-0 column, so hour 5 has
                     ' its boxes 120 px right of chk_Ma0 and its label 1 px left of them.
-                    .Location = New System.Drawing.Point(chk_Ma0.Left - 1 + 24 * Rij, lbl_Uur0.Top)
+                    .Location = New System.Drawing.Point(chk_Ma0.Left - 1 + 24 * Uur, lbl_Uur0.Top)
 
                     ' Hour labels are never looked up by name. Only the CheckBox names below have
                     ' to stay unique.
-                    .Name = "lbl_Uur_" & Rij
-                    .Text = Rij.ToString("##")
+                    .Name = "lbl_Uur_" & Uur
+                    .Text = Uur.ToString("##")
                     .BackColor = Color.DarkSlateGray
                     .ForeColor = Color.White
                     .Font = lbl_Uur0.Font
                 End With
-                For Kol = 0 To 6
-                    NPlankje = New CheckBox
-                    With DirectCast(NPlankje, CheckBox)
+                For Dag = 0 To 6
+                    chkUur = New CheckBox
+                    With chkUur
                         .Size = New System.Drawing.Size(24, 24)
-                        ' The row order Ma to Zo must match the designer rows at y = 27, 51, 75,
-                        ' 99, 123, 147 and 171. These names are the keys that SetCheck and
-                        ' GetCheck look up.
-                        Select Case Kol
+                        ' The row order Ma to Zo must match the designer's hour-0 rows. These
+                        ' names are the keys that SetCheck and GetCheck look up.
+                        Select Case Dag
                             Case 0
-                                .Name = "chk_Ma" & Rij
+                                .Name = "chk_Ma" & Uur
                             Case 1
-                                .Name = "chk_Di" & Rij
+                                .Name = "chk_Di" & Uur
                             Case 2
-                                .Name = "chk_Wo" & Rij
+                                .Name = "chk_Wo" & Uur
                             Case 3
-                                .Name = "chk_Do" & Rij
+                                .Name = "chk_Do" & Uur
                             Case 4
-                                .Name = "chk_Vr" & Rij
+                                .Name = "chk_Vr" & Uur
                             Case 5
-                                .Name = "chk_Za" & Rij
+                                .Name = "chk_Za" & Uur
                             Case 6
-                                .Name = "chk_Zo" & Rij
+                                .Name = "chk_Zo" & Uur
                         End Select
                         ' Each row takes its y from the hour-0 box of the same day.
-                        .Location = New System.Drawing.Point(chk_Ma0.Left + 24 * Rij, Me.Controls(.Name.Substring(0, 6) & "0").Top)
+                        .Location = New System.Drawing.Point(chk_Ma0.Left + 24 * Uur, Me.Controls(.Name.Substring(0, 6) & "0").Top)
                     End With
-                    Me.Controls.Add(NPlankje)
+                    Me.Controls.Add(chkUur)
                 Next
-                Me.Controls.Add(ControlMaken)
+                Me.Controls.Add(lblUur)
             Next
             ' This must run after the loop, because SetCheck finds boxes by name in Me.Controls. A
             ' box that is not there yet is skipped without error.
@@ -275,10 +274,10 @@ Public Class Frm_Settings
 
     Private Sub But_CheckAll_Click(ByVal sender As System.Object,
                                    ByVal e As System.EventArgs) Handles but_CheckAll.Click
-        CheckDagen(1)
+        CheckDagen(CheckState.Checked)
     End Sub
     Private Sub But_UncheckAll_Click(ByVal sender As System.Object,
                                      ByVal e As System.EventArgs) Handles but_UncheckAll.Click
-        CheckDagen(0)
+        CheckDagen(CheckState.Unchecked)
     End Sub
 End Class
