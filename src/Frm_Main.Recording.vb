@@ -87,8 +87,7 @@ Partial Public Class Frm_Main
             Else
                 RBT_BewaarInUse.Text = "Verwijder Files uitgeschakeld"
             End If
-            Dim b As Boolean = EnumCoreAudioDevices()
-            If b = False Then
+            If Not EnumCoreAudioDevices() Then
                 MessageBox.Show("Zalraren Light draait alleen op Windows Vista of hoger: Het programma wordt nu afgesloten")
                 Frm_Main.logger.Info("frm_Main_Load() - EnumCoreAudioDeveices Geen geschikte windows versie ")
                 MyBase.Close()
@@ -319,7 +318,7 @@ Partial Public Class Frm_Main
             cmdRecord.Enabled = False
             RibbonLabelTestVersion2.Visible = Licentie_Evaluatie
 
-            ' DayOfWeek counts Sunday as 0, which matches Case 0 (N_Zondag) below.
+            ' DayOfWeek counts Sunday as 0.
             Settings2.Weekdag = DateAndTime.Now.DayOfWeek
 
             ' Timer1_Tick compares this stored hour with the clock to detect the next hour.
@@ -336,19 +335,19 @@ Partial Public Class Frm_Main
             ' recorded. An index beyond the string throws, which the outer Catch logs, and then
             ' the function returns False.
             Select Case Settings2.Weekdag
-                Case 0
+                Case DayOfWeek.Sunday
                     KwalNivo_res = (Settings2.N_Zondag(lStart) = "1")
-                Case 1
+                Case DayOfWeek.Monday
                     KwalNivo_res = (Settings2.N_Maandag(lStart) = "1")
-                Case 2
+                Case DayOfWeek.Tuesday
                     KwalNivo_res = (Settings2.N_Dinsdag(lStart) = "1")
-                Case 3
+                Case DayOfWeek.Wednesday
                     KwalNivo_res = (Settings2.N_Woensdag(lStart) = "1")
-                Case 4
+                Case DayOfWeek.Thursday
                     KwalNivo_res = (Settings2.N_Donderdag(lStart) = "1")
-                Case 5
+                Case DayOfWeek.Friday
                     KwalNivo_res = (Settings2.N_Vrijdag(lStart) = "1")
-                Case 6
+                Case DayOfWeek.Saturday
                     KwalNivo_res = (Settings2.N_Zaterdag(lStart) = "1")
             End Select
 
@@ -386,14 +385,6 @@ Partial Public Class Frm_Main
             Settings2.PName = Settings2.LogDir & DateAndTime.Now.ToString("yyyy-MM-dd_HH") & ".mp3"
             logger.Info("Programmanaam = " & Settings2.PName)
 
-            Try
-            Catch ex As Exception
-                logger.Error("frm_Main-OpnameInfo " & ex.Message)
-
-                Return Return_Aufnahme
-            End Try
-
-
             If Settings2.Kwaliteit = 0 Then
                 Status = RecLightStatus.statusYellow
                 RibbonLabelStatType.Text = String.Empty
@@ -404,7 +395,7 @@ Partial Public Class Frm_Main
             Else
                 Status = RecLightStatus.statusRed
                 txt_naam.Text = Settings2.PName
-                Nfi.BalloonTipTitle = "Opname Uur " & txt_uur.Text.ToString
+                Nfi.BalloonTipTitle = "Opname Uur " & txt_uur.Text
                 logger.Info(Nfi.BalloonTipTitle)
             End If
             Nfi.BalloonTipText = txt_naam.Text
@@ -521,15 +512,14 @@ Partial Public Class Frm_Main
             ' interval back to 500 ms.
             Timer1.Interval = 60000
             logger.Debug(" Timer1_Tick volgende opname")
-            Dim bRes As Boolean = OpnameInfo()
-            If bRes = True Then
+            If OpnameInfo() Then
 
                 ' If a recording is already running, it continues into the new hour's file without
                 ' stopping. If nothing is running, a full start is needed, because this hour is
                 ' scheduled.
                 If Settings2.flgRecord Then
                     'Taginfo Bijwerken en nieuw bestand starten
-                    AudioSoundRecorder1.TagInfoAddToRecSession(Settings2.OmroepNaam, "ZalraRen Light " & Application.ProductVersion.ToString, "", Now.Year.ToString)
+                    AudioSoundRecorder1.TagInfoAddToRecSession(Settings2.OmroepNaam, "ZalraRen Light " & Application.ProductVersion, "", Now.Year.ToString)
                     logger.Info(" Timer1_Tick volgende opname " & Settings2.PName)
 
                     AudioSoundRecorder1.SwitchOutputFileEx(Settings2.PName, True)
@@ -636,7 +626,7 @@ Partial Public Class Frm_Main
                 logger.Debug("Frm_Main StartRecord enable Autogain: " & CStr(TB_VolumeAuto.Pressed))
                 AudioSoundRecorder1.EnableAutoGainController(TB_VolumeAuto.Pressed)
 
-                AudioSoundRecorder1.TagInfoAddToRecSession(Settings2.OmroepNaam, "ZalraRen Light " & Application.ProductVersion.ToString, "", Now.Year.ToString)
+                AudioSoundRecorder1.TagInfoAddToRecSession(Settings2.OmroepNaam, "ZalraRen Light " & Application.ProductVersion, "", Now.Year.ToString)
                 logger.Debug("Frm_Main StartRecord  Start from Inputdevice " & Settings2.PName)
                 '
                 ' start a new file

@@ -7,7 +7,7 @@ Public Class Zalraren_Splash
         'bij start
         Try
             logger = LogManager.GetLogger("TelveNor")
-            Lblversion.Text = Application.ProductVersion.ToString
+            Lblversion.Text = Application.ProductVersion
 
             Me.Show()
             Tmr_OpacityLoad.Enabled = True
