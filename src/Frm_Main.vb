@@ -3,9 +3,6 @@ Imports AudioSoundRecorder
 Imports AudioSoundRecorder.Utils
 Imports System.Threading
 Imports System.ComponentModel
-Imports OpenFileDialog
-
-Imports Util
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class Frm_Main
