@@ -525,12 +525,4 @@ Partial Public Class Frm_Main
         ControleerUpdate(True)
     End Sub
 
-    Private Sub CB_OutDevice_SelectedIndexChanged_1(sender As System.Object, e As System.EventArgs) Handles CB_OutDevice.SelectedIndexChanged
-        UpdateDevice(enumCoreAudioDataFlows.eRender)
-        If Not My.Settings.OutputDevice.Equals(sender.selectedindex) Then
-            My.Settings.OutputDevice = sender.selectedindex
-            My.Settings.Save()
-        End If
-    End Sub
-
 End Class
